@@ -107,7 +107,7 @@ Partial Class frmMain
         Me.Label3.Size = New System.Drawing.Size(524, 30)
         Me.Label3.TabIndex = 1
         Me.Label3.Text = "SubDirectoryCleanUp.exe [/path ""...""] [/days n] [/log ""...""] [/logall] [/lognum" & _
-            " n] [/logssize n] [/logonly]" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                              " & _
+            " n] [/logsize n] [/logonly]" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                              " & _
             "                  [/cleanuprootfiles] [/all]"
         '
         'linkDonate
@@ -182,7 +182,7 @@ Partial Class frmMain
         Me.Label4.TabIndex = 1
         Me.Label4.Text = "SubDirectoryCleanUp.exe /path ""C:\Path\To\Watched Folder"" /days 30 /log ""C:\LogF" & _
             "ile.txt"" " & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                              " & _
-            "                  /logall /lognum 2 /logssize 262144 /rl1"
+            "                  /logall /lognum 2 /logsize 262144 /rl1"
         '
         'ExitToolStripMenuItem
         '
