@@ -222,6 +222,6 @@ Public Class frmSetSettings
     End Sub
 
     Private Sub linkDonate_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles linkDonate.LinkClicked
-        System.Diagnostics.Process.Start("https://sourceforge.net/donate/index.php?group_id=YOUR_GROUP_ID")
+        System.Diagnostics.Process.Start("https://sourceforge.net/donate/index.php?group_id=633279")
     End Sub
 End Class
