@@ -55,6 +55,7 @@ Partial Class frmCLIString
         'txtCLIString
         '
         Me.txtCLIString.ContextMenuStrip = Me.ContextMenuStrip1
+        Me.txtCLIString.ContextMenu = Nothing
         Me.txtCLIString.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtCLIString.Location = New System.Drawing.Point(15, 39)
         Me.txtCLIString.Multiline = True

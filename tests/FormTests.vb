@@ -80,6 +80,16 @@ Public Class FormTests
                        WhenOpen("frmCLIString", Sub(CLIString)
                                                     Dim Box As TextBox = Part(CLIString, "txtCLIString")
                                                     Clipboard.Clear()
+                                                    ' A real right-click, as a user opens the menu; should another menu open instead, Escape shuts it.
+                                                    Dim Spot As Drawing.Point = Box.PointToScreen(New Drawing.Point(20, 20))
+                                                    Using Click As Process = Process.Start("xdotool", "mousemove " & Spot.X & " " & Spot.Y & " click 3 sleep 5 key Escape")
+                                                        Dim Limit As Date = Now.AddSeconds(10)
+                                                        Do Until Box.ContextMenuStrip.Visible OrElse Now > Limit
+                                                            Application.DoEvents()
+                                                        Loop
+                                                        If Not Click.HasExited Then Click.Kill()
+                                                    End Using
+                                                    Assert.True(Box.ContextMenuStrip.Visible, "Copy String did not open on a right-click")
                                                     Box.ContextMenuStrip.Items("CopyToolStripMenuItem").PerformClick()
                                                     Assert.Equal(Read(CLIString), Clipboard.GetText())
                                                     Assert.False(CLIString.Visible)
