@@ -5,7 +5,7 @@ Public Class frmSetSettings
     ''' form.
     ''' </summary>
     Public CLIString As String
-    Public FileSize As Integer
+    Public FileSize As Long
 
 
     Private Sub frmSetSettings_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -107,7 +107,7 @@ Public Class frmSetSettings
 
         'calculate filesize
         If txtMaxLogFileSize.Text <> "" Then
-            sCalculateBytes(CInt(txtMaxLogFileSize.Text))
+            sCalculateBytes(CLng(txtMaxLogFileSize.Text))
         Else
             ' Resetting to 0 keeps a size from an earlier generate out of this string, and a 0
             ' leaves /logsize out.
@@ -116,8 +116,9 @@ Public Class frmSetSettings
 
         'append options 
         If txtInitialFolder.Text <> "" Then
-            ' The path is quoted so a folder with spaces stays one argument.
-            CLIString = CLIString & " /p """ & txtInitialFolder.Text & """"
+            ' The path is quoted so a folder with spaces stays one argument. A trailing backslash,
+            ' as in a drive root, is doubled so that it does not escape the closing quote.
+            CLIString = CLIString & " /p """ & txtInitialFolder.Text & If(txtInitialFolder.Text.EndsWith("\"), "\", "") & """"
         End If
 
         If txtMaxAge.Text <> "" Then
@@ -169,7 +170,7 @@ Public Class frmSetSettings
     ''' Turns the size typed in the chosen unit into bytes in FileSize. For example, 3 KB gives 3 *
     ''' 1024 = 3072 and 2 MB gives 2 * 1048576 = 2097152.
     ''' </summary>
-    Private Sub sCalculateBytes(ByVal size As Integer)
+    Private Sub sCalculateBytes(ByVal size As Long)
 
         If ComboBox1.SelectedItem = "bytes" Then
             FileSize = size

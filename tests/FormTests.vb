@@ -61,6 +61,7 @@ Public Class FormTests
                        WhenOpen("frmCLIString", Sub(CLIString) Strings.Add(Read(CLIString)))
                        Part(Settings, "btnGenerateCLI").PerformClick()
                        Fill(Settings, "MB")
+                       Part(Settings, "txtMaxLogFileSize").Text = "2048"
                        Part(Settings, "cbxLogAll").Checked = False
                        WhenOpen("frmCLIString", Sub(CLIString) Strings.Add(Read(CLIString)))
                        Part(Settings, "GenerateCLIStringToolStripMenuItem").PerformClick()
@@ -69,7 +70,7 @@ Public Class FormTests
                        Part(Settings, "btnGenerateCLI").PerformClick()
                    End Sub)
         Assert.Equal({"SubDirectoryCleanup.exe  /p ""/srv/watched"" /days ""30"" /log ""/srv/log.txt"" /logall /ln ""2"" /logsize 2048 /rl1 /cleanuprootfiles /all /logonly",
-                      "SubDirectoryCleanup.exe  /p ""/srv/watched"" /days ""30"" /log ""/srv/log.txt"" /ln ""2"" /logsize 2097152 /rl1 /cleanuprootfiles /all /logonly",
+                      "SubDirectoryCleanup.exe  /p ""/srv/watched"" /days ""30"" /log ""/srv/log.txt"" /ln ""2"" /logsize 2147483648 /rl1 /cleanuprootfiles /all /logonly",
                       "SubDirectoryCleanup.exe "}, Strings)
     End Sub
 
