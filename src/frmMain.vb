@@ -28,7 +28,7 @@ Public Class frmMain
     Private LogErrors As Boolean
     Private LogAll As Boolean
     Private LogFilesToKeep As Integer
-    Private LogFileSize As Integer
+    Private LogFileSize As Long
     Private DaysToKeep As Integer
     Private CleanupSubFolders As Boolean
     Private DeleteAnyOldFiles As Boolean
@@ -75,21 +75,21 @@ Public Class frmMain
                     Dim SysItem As FileSystemInfo
                     For Each SysItem In di.GetFileSystemInfos()
 
-                        ' This is an equality test, not a flag test. Only items whose attributes
-                        ' are exactly Directory are handled as folders, and anything else takes
-                        ' the file branches.
-                        If SysItem.Attributes = FileAttributes.Directory Then
+                        ' A flag test, so a folder that also carries another attribute, such as
+                        ' archive or read-only, is still handled as a folder.
+                        If (SysItem.Attributes And FileAttributes.Directory) = FileAttributes.Directory Then
                             Dim SubDi As DirectoryInfo = New DirectoryInfo(SysItem.FullName)
                             Dim SubSysItem As FileSystemInfo
                             For Each SubSysItem In SubDi.GetFileSystemInfos()
 
-                                If SubSysItem.Attributes = FileAttributes.Directory Then
+                                If (SubSysItem.Attributes And FileAttributes.Directory) = FileAttributes.Directory Then
                                     If DeleteAnyOldFiles = False Then
+                                        ' The search leaves Delete as it is for a folder with no
+                                        ' files, so it starts True here and no earlier folder's
+                                        ' result is left over.
+                                        Delete = True
                                         Me.sRecursiveSearch(SubSysItem.FullName)
                                     End If
-                                    ' Delete is a form field shared by both searches. It holds
-                                    ' whatever the last search set, which can be a result left
-                                    ' over from an earlier folder.
                                     If Delete = True Or DeleteAnyOldFiles = True Then
                                         Me.sRecursiveDelete(SubSysItem.FullName)
                                     End If
@@ -113,22 +113,24 @@ Public Class frmMain
                                                 Dim di3 As New FileInfo(SubSysItem.FullName)
                                                 ' Sizes and counts are added even in log-only mode,
                                                 ' so the summary reports what would have been freed.
-                                                BytesCleanedUp = BytesCleanedUp + di3.Length
+                                                ' A file that fails to delete is not counted.
+                                                Dim FileLength As Long = di3.Length
                                                 If LogOnly = False Then
                                                     SubSysItem.Delete()
                                                 End If
+                                                BytesCleanedUp = BytesCleanedUp + FileLength
                                                 FilesCleanedUp += 1
                                                 If LogAll = True Then
                                                     Me.sWriteToLog(Now.ToString() & " - Deleted: \" & SysItem.ToString() & "\" & SubSysItem.ToString(), CLI_LogFile, LogFileSize, LogFilesToKeep)
                                                 End If
                                             End If
                                         Catch ex As Exception
-                                            ' Only a not-empty message is logged here. Any other
-                                            ' failure on this file passes without a log entry.
                                             If ex.Message.Contains("The directory is not empty.") = True Then
                                                 If LogErrors = True Then
                                                     Me.sWriteToLog(Now.ToString() & " - ERROR - \" & SysItem.ToString() & " is not empty.", CLI_LogFile, LogFileSize, LogFilesToKeep)
                                                 End If
+                                            ElseIf LogErrors = True Then
+                                                Me.sWriteToLog(Now.ToString() & " - ERROR - " & ex.Message, CLI_LogFile, LogFileSize, LogFilesToKeep)
                                             End If
                                         End Try
 
@@ -143,14 +145,21 @@ Public Class frmMain
                             Dim di3 As New FileInfo(SysItem.FullName)
                             ' No age test applies to root files. With /cleanuprootfiles, every
                             ' file directly under the watched folder is counted and, unless
-                            ' log-only, deleted.
-                            BytesCleanedUp = BytesCleanedUp + di3.Length
+                            ' log-only, deleted. One that fails to delete is logged, not counted.
+                            Try
+                                Dim FileLength As Long = di3.Length
 
 
-                            If LogOnly = False Then
-                                SysItem.Delete()
-                            End If
-                            FilesCleanedUp += 1
+                                If LogOnly = False Then
+                                    SysItem.Delete()
+                                End If
+                                BytesCleanedUp = BytesCleanedUp + FileLength
+                                FilesCleanedUp += 1
+                            Catch ex As Exception
+                                If LogErrors = True Then
+                                    Me.sWriteToLog(Now.ToString() & " - ERROR - " & ex.Message, CLI_LogFile, LogFileSize, LogFilesToKeep)
+                                End If
+                            End Try
                         End If
                     Next
                     ' @@@@ Remove empty top level directories
@@ -160,8 +169,8 @@ Public Class frmMain
                         ' non-empty one throws and is skipped. In log-only mode nothing is
                         ' deleted, so every top-level folder is counted.
                         For Each SysItem In di.GetFileSystemInfos()
-                            If SysItem.Attributes = FileAttributes.Directory Then
-                                If SysItem.Attributes = FileAttributes.Directory Then
+                            If (SysItem.Attributes And FileAttributes.Directory) = FileAttributes.Directory Then
+                                If (SysItem.Attributes And FileAttributes.Directory) = FileAttributes.Directory Then
                                     Try
                                         Dim di2 As New DirectoryInfo(SysItem.FullName)
                                         If LogOnly = False Then
@@ -431,7 +440,7 @@ Public Class frmMain
         Dim SysItem As FileSystemInfo
 
         For Each SysItem In di.GetFileSystemInfos
-            If SysItem.Attributes = FileAttributes.Directory Then
+            If (SysItem.Attributes And FileAttributes.Directory) = FileAttributes.Directory Then
                 Me.sRecursiveSearch(SysItem.FullName)
                 If Delete = False Then
                     Exit Sub
@@ -491,10 +500,11 @@ Public Class frmMain
                 'check to see if file is older than age specified
                 If File.GetLastWriteTime(CurrentFile.FullName) < Now.AddDays(-DaysToKeep) Or CurrentFile.Name.ToLower = "thumbs.db" Then
                     Dim di2 As New FileInfo(CurrentFile.FullName)
-                    BytesCleanedUp = BytesCleanedUp + di2.Length
+                    Dim FileLength As Long = di2.Length
                     If LogOnly = False Then
                         CurrentFile.Delete()
                     End If
+                    BytesCleanedUp = BytesCleanedUp + FileLength
                     FilesCleanedUp += 1
                     If LogAll = True Then
                         ' Removing InitialPath makes the logged path relative to the watched
@@ -590,8 +600,12 @@ Public Class frmMain
                     End If
                 Next i
 
-                '' Move the main log.
-                File.Move(file_name, file_name & ".1")
+                '' Move the main log, or with no backups to keep, remove it.
+                If num_backups > 0 Then
+                    File.Move(file_name, file_name & ".1")
+                Else
+                    File.Delete(file_name)
+                End If
             End If
 
             '' Write the new log entries.

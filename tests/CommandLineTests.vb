@@ -50,10 +50,21 @@ Public Class CommandLineTests
 
     <Fact>
     Public Sub CleanupRootFilesDeletesFilesDirectlyUnderTheWatchedFolder()
-        Dim p As Program = New Program().File("root.txt", 0).File("a/new.txt", 0)
-        p.Run("/path", p.Watched, "/days", "5", "/cleanuprootfiles", "/log", p.Log)
+        Dim p As Program = New Program().File("root.txt", 0).File("a/new.txt", 0).File(".hidden/old.txt", 10).File("locked.txt", 0)
+        ' A folder that also carries another attribute (here hidden) is still a folder, and a file
+        ' that can't be deleted is logged, not counted.
+        Dim Locked As String = Path.Combine(p.Watched, "locked.txt")
+        Chattr("+i", Locked)
+        Try
+            p.Run("/path", p.Watched, "/days", "5", "/cleanuprootfiles", "/log", p.Log)
+        Finally
+            Chattr("-i", Locked)
+        End Try
         Assert.False(p.Has("root.txt"))
         Assert.True(p.Has("a/new.txt"))
+        Assert.False(p.Has(".hidden/old.txt"))
+        Assert.Contains(" - ERROR - ", p.LogText())
+        Assert.Contains("0 folders and 2 files totalling 10 bytes have been cleaned up", p.LogText())
     End Sub
 
     <Fact>
@@ -83,6 +94,9 @@ Public Class CommandLineTests
         Assert.DoesNotContain("======", p.LogText())
         Assert.True(IO.File.Exists(p.Log & ".1"))
         Assert.False(IO.File.Exists(p.Log & ".2"))
+        ' The size frmSetSettings writes for 2048 MB.
+        p.Run("/path", p.Watched, "/days", "5", "/log", p.Log, "/logsize", "2147483648")
+        Assert.Contains("======", p.LogText())
     End Sub
 
     <Fact>
@@ -125,6 +139,14 @@ Public Class CommandLineTests
             Program.Ended(Run)
         End Using
         Assert.True(p.Has("a/old.txt"))
+    End Sub
+
+    ''' <summary>Sets or clears the immutable flag, which keeps even root from deleting the file.</summary>
+    Private Sub Chattr(ByVal Flag As String, ByVal FileName As String)
+        Using c As Process = Process.Start("chattr", Flag & " """ & FileName & """")
+            c.WaitForExit()
+            Assert.Equal(0, c.ExitCode)
+        End Using
     End Sub
 
     Private Function Xdotool(ByVal ParamArray Args As String()) As String
