@@ -50,7 +50,7 @@ Public Class frmSetSettings
         'Get the file name of the log file to report on, MUST BE .TXT FILE
         If tOF.ShowDialog = DialogResult.OK Then
 
-            txtLogFile.Text = tOF.FileName.ToString
+            txtLogFile.Text = tOF.FileName
             txtLogFile.Focus()
 
         Else
@@ -186,9 +186,9 @@ Public Class frmSetSettings
 
         'only allow numbers and bksp
         Dim allowed As String = "1234567890"
-        ' ChrW(8) is backspace; letting it through keeps deleting possible. Setting Handled drops
+        ' Letting backspace through keeps deleting possible. Setting Handled drops
         ' every other key.
-        If Not allowed.Contains(e.KeyChar) AndAlso Not e.KeyChar = ChrW(8) Then
+        If Not allowed.Contains(e.KeyChar) AndAlso Not e.KeyChar = ControlChars.Back Then
             e.Handled = True
         End If
 
@@ -198,7 +198,7 @@ Public Class frmSetSettings
 
         'only allow numbers and bksp
         Dim allowed As String = "1234567890"
-        If Not allowed.Contains(e.KeyChar) AndAlso Not e.KeyChar = ChrW(8) Then
+        If Not allowed.Contains(e.KeyChar) AndAlso Not e.KeyChar = ControlChars.Back Then
             e.Handled = True
         End If
 
@@ -208,7 +208,7 @@ Public Class frmSetSettings
 
         'only allow numbers and bksp
         Dim allowed As String = "1234567890"
-        If Not allowed.Contains(e.KeyChar) AndAlso Not e.KeyChar = ChrW(8) Then
+        If Not allowed.Contains(e.KeyChar) AndAlso Not e.KeyChar = ControlChars.Back Then
             e.Handled = True
         End If
 
