@@ -110,11 +110,11 @@ Public Class frmMain
                                             ' With /days 0, every file written before this moment
                                             ' qualifies.
                                             If File.GetLastWriteTime(SubSysItem.FullName) < Now.AddDays(-DaysToKeep) Then
-                                                Dim di3 As New FileInfo(SubSysItem.FullName)
+                                                Dim fi As New FileInfo(SubSysItem.FullName)
                                                 ' Sizes and counts are added even in log-only mode,
                                                 ' so the summary reports what would have been freed.
                                                 ' A file that fails to delete is not counted.
-                                                Dim FileLength As Long = di3.Length
+                                                Dim FileLength As Long = fi.Length
                                                 If LogOnly = False Then
                                                     SubSysItem.Delete()
                                                 End If
@@ -142,12 +142,12 @@ Public Class frmMain
                             Next SubSysItem
                         ElseIf CleanupRootFiles = True Then
                             ' @@@@ Root files clean up
-                            Dim di3 As New FileInfo(SysItem.FullName)
+                            Dim fi As New FileInfo(SysItem.FullName)
                             ' No age test applies to root files. With /cleanuprootfiles, every
                             ' file directly under the watched folder is counted and, unless
                             ' log-only, deleted. One that fails to delete is logged, not counted.
                             Try
-                                Dim FileLength As Long = di3.Length
+                                Dim FileLength As Long = fi.Length
 
 
                                 If LogOnly = False Then
@@ -349,7 +349,7 @@ Public Class frmMain
             If CLI_CleanupSubFolders = "true" Or CLI_CleanupSubFolders = "false" Then
                 CleanupSubFolders = CLI_CleanupSubFolders
             Else
-                CLI_CleanupSubFolders = False
+                CleanupSubFolders = False
             End If
         Else
             CleanupSubFolders = False
@@ -434,8 +434,6 @@ Public Class frmMain
     Private Sub sRecursiveSearch(ByVal path As String)
         'Recurse on subdirectories
 
-        Dim sdirs As Integer = 1
-
         Dim di As New DirectoryInfo(path)
         Dim SysItem As FileSystemInfo
 
@@ -464,8 +462,6 @@ Public Class frmMain
     Private Sub sSingleDirSearch(ByVal path As String)
         Dim di As New DirectoryInfo(path)
         Dim SysItem As FileSystemInfo
-
-        Dim sdirs As Integer = 1
 
         For Each SysItem In di.GetFileSystemInfos
             If File.GetLastWriteTime(SysItem.FullName) < Now.AddDays(-DaysToKeep) Then
@@ -499,8 +495,7 @@ Public Class frmMain
 
                 'check to see if file is older than age specified
                 If File.GetLastWriteTime(CurrentFile.FullName) < Now.AddDays(-DaysToKeep) Or CurrentFile.Name.ToLower = "thumbs.db" Then
-                    Dim di2 As New FileInfo(CurrentFile.FullName)
-                    Dim FileLength As Long = di2.Length
+                    Dim FileLength As Long = CurrentFile.Length
                     If LogOnly = False Then
                         CurrentFile.Delete()
                     End If
