@@ -633,7 +633,7 @@ Public Class frmMain
         Process.Start("https://sourceforge.net/donate/index.php?group_id=633279")
     End Sub
 
-    Private Sub SwithMailOnlineToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles OnlineToolStripMenuItem.Click
+    Private Sub OnlineToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles OnlineToolStripMenuItem.Click
         Process.Start("http://subdirectorycleanup.sellera.com")
     End Sub
 
